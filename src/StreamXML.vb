@@ -343,7 +343,7 @@ Public Class StreamXML
             xmlRow = xmlDoc.CreateElement("Riga")
             xmlRow.SetAttribute("Testata", "N")
 
-            If rowMalattia(10).Equals("S") And Year(rowMalattia(0)) >= 2013 Then
+            If rowMalattia(12).Equals("S") And Year(rowMalattia(0)) >= 2013 Then
                 colore = "red"
             Else
                 colore = "black"
