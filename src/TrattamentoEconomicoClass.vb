@@ -146,6 +146,12 @@ Public Class TrattamentoEconomicoClass
 
                     giorni_rimasti = elencoAssenze(indice).Durata
 
+                    ' The days at 50% given for a past event, the last of the list, are taken out
+                    ' of its days before the split.
+                    If indice = indice_partenza Then
+                        giorni_rimasti -= giorni_pregressi_50
+                    End If
+
 
                     'Operazioni sul comporto
                     If giorni_rimasti > giorni_tg_comporto Then
@@ -230,6 +236,10 @@ Public Class TrattamentoEconomicoClass
                         flag_penalizzazione = False
                     End If
 
+                End If
+
+                If indice = indice_partenza Then
+                    giorni_50_totali += giorni_pregressi_50
                 End If
 
                 elencoAssenze(indice).GiorniPagati_0 = giorni_0

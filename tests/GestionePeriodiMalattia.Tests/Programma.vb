@@ -34,14 +34,27 @@ Friend Module Programma
         oggetto.GetType().GetField(nome, Tutti).SetValue(oggetto, valore)
     End Sub
 
-    ' A new empty database in a folder of its own, and the main window's Load run on it as at start.
+    ' A new empty database in a folder of its own, and the main window started on it.
     Friend Sub NuovoDatabase()
         Dim cartella As String = Path.Combine(Path.GetTempPath(), "gpm-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(cartella)
         AppDomain.CurrentDomain.SetData("DataDirectory", cartella)
         Modulo(Of MainMdiForm)().Dispose()
-        Chiama(Modulo(Of MainMdiForm)(), "MainMdiForm_Load", Nothing, EventArgs.Empty)
+        Modulo(Of MainMdiForm)().Show()
     End Sub
+
+    ' A menu item of the main window, clicked.
+    Friend Sub Menu(ByVal gestore As String)
+        Chiama(Modulo(Of MainMdiForm)(), gestore, Nothing, EventArgs.Empty)
+    End Sub
+
+    Friend Function Voce(ByVal nome As String) As ToolStripItem
+        Return CType(Membro(Modulo(Of MainMdiForm)(), nome), ToolStripItem)
+    End Function
+
+    Friend Function Controllo(Of T As Control)(ByVal modulo As Form, ByVal nome As String) As T
+        Return CType(Membro(modulo, nome), T)
+    End Function
 
     Friend Function Connessione() As Object
         Return Membro(Membro(Modulo(Of MainMdiForm)(), "DIPENDENTITableAdapter"), "Connection")
