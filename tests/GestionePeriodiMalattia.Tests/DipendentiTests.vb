@@ -78,4 +78,21 @@ Public Class DipendentiTests
         Assert.Equal("Viola", elenco.Rows(0)(0))
     End Sub
 
+    <Fact>
+    Public Sub Pagina_principale_chiude_le_finestre_ed_Esci_chiude_il_programma()
+        Dim main As MainMdiForm = Modulo(Of MainMdiForm)()
+        Menu("ElencoDipendentiToolStripMenuItem_Click")
+        Voce("MalattieMenu").Enabled = True
+        Voce("NuovoEventoToolStripButton").Enabled = True
+        Assert.Single(main.MdiChildren)
+
+        Menu("PaginaPrincipaleToolStripMenuItem_Click")
+        Assert.Empty(main.MdiChildren)
+        Assert.False(Voce("MalattieMenu").Enabled)
+        Assert.False(Voce("NuovoEventoToolStripButton").Enabled)
+
+        Menu("ExitToolStripMenuItem_Click")
+        Assert.True(main.IsDisposed)
+    End Sub
+
 End Class
