@@ -180,25 +180,29 @@ Public Class GestioneDipendentiForm
 
     ' INSERT del nuovo dipendente o UPDATE di quello in modifica, con i valori dei campi
     Private Sub GesioneDb()
-        Dim objCommand As OleDbCommand
-        Dim connection As OleDbConnection = MainMdiForm.DIPENDENTITableAdapter.Connection
+        Dim valori As New List(Of Object) From {TextBox1.Text.Trim, TextBox2.Text.Trim, TextBox3.Text.Trim, ComboBox1.Text,
+                                                DateTimePicker1.Value.Date, CType(ComboBox2.SelectedItem, ComboListClass).ItemData}
+        If m_action.Equals("NUOVO") Then
+            EseguiComando("INSERT INTO DIPENDENTI (Matricola,Cognome,Nome,Sesso,DataAssunzione,CodQualifica,FlagEliminato) VALUES(?,?,?,?,?,?,'N')", valori)
+        Else
+            valori.Add(m_id_dipendente)
+            EseguiComando("UPDATE DIPENDENTI SET Matricola=?,Cognome=?,Nome=?,Sesso=?,DataAssunzione=?,CodQualifica=? WHERE IdDipendente=?", valori)
+        End If
+    End Sub
 
+    ' Esegue il comando con i parametri posizionali; le date sono passate come date
+    Private Sub EseguiComando(ByVal query_string As String, ByVal valori As List(Of Object))
+        Dim connection As OleDbConnection = MainMdiForm.DIPENDENTITableAdapter.Connection
         Try
             connection.Open()
-            If m_action.Equals("NUOVO") Then
-                objCommand = New OleDbCommand("INSERT INTO DIPENDENTI (Matricola,Cognome,Nome,Sesso,DataAssunzione,CodQualifica,FlagEliminato) VALUES(?,?,?,?,?,?,'N')", connection)
-            Else
-                objCommand = New OleDbCommand("UPDATE DIPENDENTI SET Matricola=?,Cognome=?,Nome=?,Sesso=?,DataAssunzione=?,CodQualifica=? WHERE IdDipendente=?", connection)
-            End If
-            objCommand.Parameters.AddWithValue("?", TextBox1.Text.Trim)
-            objCommand.Parameters.AddWithValue("?", TextBox2.Text.Trim)
-            objCommand.Parameters.AddWithValue("?", TextBox3.Text.Trim)
-            objCommand.Parameters.AddWithValue("?", ComboBox1.Text)
-            objCommand.Parameters.Add("?", OleDbType.Date).Value = DateTimePicker1.Value.Date
-            objCommand.Parameters.AddWithValue("?", CType(ComboBox2.SelectedItem, ComboListClass).ItemData)
-            If Not m_action.Equals("NUOVO") Then
-                objCommand.Parameters.AddWithValue("?", m_id_dipendente)
-            End If
+            Dim objCommand As New OleDbCommand(query_string, connection)
+            For Each valore As Object In valori
+                If TypeOf valore Is Date Then
+                    objCommand.Parameters.Add("?", OleDbType.Date).Value = valore
+                Else
+                    objCommand.Parameters.AddWithValue("?", valore)
+                End If
+            Next
             objCommand.ExecuteNonQuery()
         Finally
             If connection.State = ConnectionState.Open Then
@@ -228,17 +232,7 @@ Public Class GestioneDipendentiForm
     End Sub
 
     Private Sub EliminaDipendente()
-        Dim connection As OleDbConnection = MainMdiForm.DIPENDENTITableAdapter.Connection
-        Try
-            connection.Open()
-            Dim objCommand As New OleDbCommand("UPDATE DIPENDENTI SET FlagEliminato='S' WHERE IdDipendente=?", connection)
-            objCommand.Parameters.AddWithValue("?", m_id_dipendente)
-            objCommand.ExecuteNonQuery()
-        Finally
-            If connection.State = ConnectionState.Open Then
-                connection.Close()
-            End If
-        End Try
+        EseguiComando("UPDATE DIPENDENTI SET FlagEliminato='S' WHERE IdDipendente=?", New List(Of Object) From {m_id_dipendente})
         m_id_dipendente = 0
         MainMdiForm.IdDipendente = 0
         AbilitaMenuDipendente(False)
