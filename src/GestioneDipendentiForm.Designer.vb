@@ -75,8 +75,8 @@ Partial Class GestioneDipendentiForm
         '
         'Button4
         '
-        Me.Button4.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Button4.Location = New System.Drawing.Point(841, 563)
+        Me.Button4.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button4.Location = New System.Drawing.Point(841, 6)
         Me.Button4.Size = New System.Drawing.Size(80, 23)
         Me.Button4.Text = "Seleziona"
         Me.Button4.UseVisualStyleBackColor = True

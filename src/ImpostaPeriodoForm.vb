@@ -20,7 +20,6 @@ Public Class ImpostaPeriodoForm
         ViewPdfForm.Action = "MALATTIE_PERIODO"
 
         ViewPdfForm.Show()
-        Me.Dispose()
         Me.Close()
 
     End Sub
