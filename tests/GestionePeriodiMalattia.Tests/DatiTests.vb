@@ -62,9 +62,10 @@ Public Class DatiTests
         Assert.NotEqual("Chiudi", CType(Membro(modulo, "Button1"), Button).Text)
         Assert.Equal("01/03/2019", CType(Membro(modulo, "Label3"), Label).Text)
         vuoto.Dispose()
-        modulo.Dispose()
 
-        Esegui("DELETE FROM MALATTIE WHERE DataFine < ?", New Date(2019, 3, 1))
+        Dim cancella As Button = CType(Membro(modulo, "Button1"), Button)
+        Rispondi(AddressOf cancella.PerformClick, DialogResult.Yes, DialogResult.OK)
+        Assert.True(modulo.IsDisposed)
         Assert.Equal(2, Leggi("SELECT * FROM MALATTIE").Rows.Count)
         Assert.Equal(New Date(2019, 2, 20), Leggi("SELECT MIN(DataInizio) FROM MALATTIE").Rows(0)(0))
     End Sub

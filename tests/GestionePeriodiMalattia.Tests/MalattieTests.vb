@@ -21,17 +21,10 @@ Public Class MalattieTests
         Controllo(Of ComboBox)(scheda, "ComboBox1").SelectedIndex = motivazione
     End Sub
 
-    Private Shared Function Codice(ByVal scheda As GestioneMalattieForm) As String
-        Return CType(Controllo(Of ComboBox)(scheda, "ComboBox1").SelectedItem, ComboListClass).ItemData
-    End Function
-
-    ' Button1_Click past its confirmation MsgBox: the comporto, the pay split and GesioneDb (whose
-    ' messages follow the action, so it runs as from the summary).
-    Private Shared Sub Salva(ByVal scheda As GestioneMalattieForm, ByVal elenco As List(Of AssenzaDTO), Optional ByVal giorni50 As Integer = 0)
-        Dim comporto As ComportoClass = scheda.CalcoloDelComporto(CDate(Membro(scheda, "m_data_assunzione")), elenco)
-        Call New TrattamentoEconomicoClass().CalcolaTrattamentoEconomico(comporto, elenco, giorni50)
-        scheda.Action = "RIEPILOGO"
-        Chiama(scheda, "GesioneDb", elenco, CInt(comporto.GiorniPagabili_100))
+    ' Salva (Button1) clicked: its confirmation answered Yes, then the result box OK.
+    Private Shared Sub Salva(ByVal scheda As GestioneMalattieForm)
+        Dim pulsante As Button = Controllo(Of Button)(scheda, "Button1")
+        Rispondi(AddressOf pulsante.PerformClick, DialogResult.Yes, DialogResult.OK)
     End Sub
 
     Private Shared Function Nuova(ByVal inizio As Date, ByVal fine As Date, ByVal codice As String) As AssenzaDTO
@@ -45,31 +38,21 @@ Public Class MalattieTests
         Dim scheda As GestioneMalattieForm = Apri("NuovaMalattiaStripMenuItem_Click")
         Periodo(scheda, New Date(2024, 1, 10), New Date(2024, 1, 20), 0)
         Assert.Equal("11", Controllo(Of TextBox)(scheda, "TextBox1").Text)
-        Assert.True(CBool(Chiama(scheda, "ControlloCampi")))
-        Dim elenco As List(Of AssenzaDTO) = New AssenzeClass().CalcolaAssenze(m_id, New Date(2024, 1, 20))
-        elenco.Add(Nuova(New Date(2024, 1, 10), New Date(2024, 1, 20), Codice(scheda)))
-        Salva(scheda, elenco)
+        Salva(scheda)
 
         ' The next day forces a continuation; a hospital stay, so a new row joined to the last.
         scheda = Apri("NuovaMalattiaStripMenuItem_Click")
         Periodo(scheda, New Date(2024, 1, 21), New Date(2024, 2, 15), 1)
         Assert.True(Controllo(Of RadioButton)(scheda, "RadioButton2").Checked)
-        elenco = New AssenzeClass().CalcolaAssenze(m_id, New Date(2024, 2, 15))
-        Dim ultima As AssenzaDTO = elenco(elenco.Count - 1)
-        ultima.FlagDatiAction = "U"
-        ultima.IsAssenzaUnica = False
-        Dim proseguimento As AssenzaDTO = Nuova(New Date(2024, 1, 21), New Date(2024, 2, 15), Codice(scheda))
-        proseguimento.IsProseguimento = True
-        proseguimento.DataInizioTotale = ultima.DataInizioTotale
-        proseguimento.DurataTotale = ultima.DurataTotale + proseguimento.Durata
-        elenco.Add(proseguimento)
-        Salva(scheda, elenco)
+        Salva(scheda)
 
         Dim righe As DataTable = Leggi("SELECT CodTipoAssenza, Pagati_100, BonusOspedale, FlagProseguimento, TotPagabili_100 FROM MALATTIE ORDER BY DataInizio")
         Assert.Equal({"M", 11S, 0S, "N", 214S}, righe.Rows(0).ItemArray)
         Assert.Equal({"O", 0S, 26S, "S", 214S}, righe.Rows(1).ItemArray)
 
-        scheda = Apri("RiepilogoMalattieToolStripMenuItem_Click")
+        ' Salva goes on to the summary.
+        scheda = Modulo(Of GestioneMalattieForm)()
+        Assert.Equal("RIEPILOGO", scheda.Action)
         Dim griglia As DataGridView = Controllo(Of DataGridView)(scheda, "DataGridView1")
         Assert.Equal(2, griglia.Rows.Count)
         Assert.Equal("26", griglia.Rows(1).Cells(6).Value.ToString)
@@ -83,15 +66,28 @@ Public Class MalattieTests
         Dim scheda As GestioneMalattieForm = Apri("MalattiePregresseToolStripMenuItem_Click")
         Periodo(scheda, New Date(2013, 3, 5), New Date(2013, 3, 10), 0)
         Controllo(Of TextBox)(scheda, "TextBox2").Text = "2"
-        Assert.True(CBool(Chiama(scheda, "ControlloCampi")))
-        Dim elenco As List(Of AssenzaDTO) = New AssenzeClass().CalcolaAssenze(m_id, New Date(2013, 3, 10))
-        Dim pregressa As AssenzaDTO = Nuova(New Date(2013, 3, 5), New Date(2013, 3, 10), Codice(scheda))
-        pregressa.GiorniPagati_50 = 2
-        elenco.Add(pregressa)
-        Salva(scheda, elenco, 2)
+        Salva(scheda)
 
         Dim riga As DataRow = Leggi("SELECT CodTipoAssenza, Pagati_100, Pagati_50 FROM MALATTIE").Rows(0)
         Assert.Equal({"m", 4S, 2S}, riga.ItemArray)
+    End Sub
+
+    <Fact>
+    Public Sub Modifica_ultimo_evento_sposta_la_fine_e_ricalcola_i_pagati()
+        ' An event before 2013 with paid days is refused, and the form is not opened on it.
+        NuovoEvento(m_id, "m", New Date(2012, 5, 2), New Date(2012, 5, 4), 3)
+        Rispondi(Sub() Apri("ModMalattiaToolStripMenuItem_Click"), DialogResult.OK)
+        Assert.NotEqual("MODIFICA", Modulo(Of GestioneMalattieForm)().Action)
+
+        NuovoEvento(m_id, "M", New Date(2024, 1, 10), New Date(2024, 1, 20), 11)
+        Dim scheda As GestioneMalattieForm = Apri("ModMalattiaToolStripMenuItem_Click")
+        Assert.Equal("11", Controllo(Of TextBox)(scheda, "TextBox1").Text)
+        Controllo(Of DateTimePicker)(scheda, "DateTimePicker2").Value = New Date(2024, 1, 31)
+        Salva(scheda)
+
+        Dim righe As DataTable = Leggi("SELECT DataInizio, DataFine, DataFine-DataInizio+1, Pagati_100, TotPagabili_100 FROM MALATTIE ORDER BY DataInizio")
+        Assert.Equal(2, righe.Rows.Count)
+        Assert.Equal({New Date(2024, 1, 10), New Date(2024, 1, 31), 22.0, 22S, 214S}, righe.Rows(1).ItemArray)
     End Sub
 
     <Fact>
@@ -102,8 +98,8 @@ Public Class MalattieTests
         Assert.False(Controllo(Of DateTimePicker)(scheda, "DateTimePicker1").Enabled)
         Assert.Equal(New Date(2024, 5, 2), Controllo(Of DateTimePicker)(scheda, "DateTimePicker1").Value.Date)
 
-        ' Button3_Click's DELETE, past its confirmation MsgBox, on the id the form loaded.
-        Esegui("DELETE FROM MALATTIE WHERE IdMalattia=?", Membro(scheda, "m_id_ultima_assenza"))
+        Dim cancella As Button = Controllo(Of Button)(scheda, "Button3")
+        Rispondi(AddressOf cancella.PerformClick, DialogResult.Yes, DialogResult.OK)
         Dim restano As DataTable = Leggi("SELECT DataInizio FROM MALATTIE")
         Assert.Equal(1, restano.Rows.Count)
         Assert.Equal(New Date(2024, 1, 10), restano.Rows(0)(0))

@@ -48,6 +48,27 @@ Friend Module Programma
         Chiama(Modulo(Of MainMdiForm)(), gestore, Nothing, EventArgs.Empty)
     End Sub
 
+    ' A click that opens message boxes, each answered in turn as the user would: a Timer finds the
+    ' open box among Application.OpenForms and sets its DialogResult, which closes it. A box past
+    ' the answers given is answered No, and the count of boxes then fails the test.
+    Friend Sub Rispondi(ByVal clic As Action, ParamArray risposte() As DialogResult)
+        Dim numero As Integer = 0
+        Using timer As New Timer With {.Interval = 20}
+            AddHandler timer.Tick, Sub()
+                                       For Each box As Form In Application.OpenForms
+                                           If box.GetType().FullName = "System.Windows.Forms.MessageBox+MessageBoxForm" AndAlso box.DialogResult = DialogResult.None Then
+                                               box.DialogResult = If(numero < risposte.Length, risposte(numero), DialogResult.No)
+                                               numero += 1
+                                               Exit For
+                                           End If
+                                       Next
+                                   End Sub
+            timer.Start()
+            clic()
+        End Using
+        Assert.Equal(risposte.Length, numero)
+    End Sub
+
     Friend Function Voce(ByVal nome As String) As ToolStripItem
         Return CType(Membro(Modulo(Of MainMdiForm)(), nome), ToolStripItem)
     End Function
