@@ -63,8 +63,7 @@ Public Class DatiTests
         Assert.Equal("01/03/2019", CType(Membro(modulo, "Label3"), Label).Text)
         vuoto.Dispose()
 
-        Dim cancella As Button = CType(Membro(modulo, "Button1"), Button)
-        Rispondi(AddressOf cancella.PerformClick, DialogResult.Yes, DialogResult.OK)
+        Conferma(modulo, "Button1")
         Assert.True(modulo.IsDisposed)
         Assert.Equal(2, Leggi("SELECT * FROM MALATTIE").Rows.Count)
         Assert.Equal(New Date(2019, 2, 20), Leggi("SELECT MIN(DataInizio) FROM MALATTIE").Rows(0)(0))

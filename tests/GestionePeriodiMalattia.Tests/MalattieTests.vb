@@ -21,12 +21,6 @@ Public Class MalattieTests
         Controllo(Of ComboBox)(scheda, "ComboBox1").SelectedIndex = motivazione
     End Sub
 
-    ' Salva (Button1) clicked: its confirmation answered Yes, then the result box OK.
-    Private Shared Sub Salva(ByVal scheda As GestioneMalattieForm)
-        Dim pulsante As Button = Controllo(Of Button)(scheda, "Button1")
-        Rispondi(AddressOf pulsante.PerformClick, DialogResult.Yes, DialogResult.OK)
-    End Sub
-
     Private Shared Function Nuova(ByVal inizio As Date, ByVal fine As Date, ByVal codice As String) As AssenzaDTO
         Dim durata As Integer = fine.Subtract(inizio).Days + 1
         Return New AssenzaDTO With {.DataInizio = inizio, .DataFine = fine, .DataInizioTotale = inizio, .Durata = durata, .DurataTotale = durata,
@@ -38,13 +32,13 @@ Public Class MalattieTests
         Dim scheda As GestioneMalattieForm = Apri("NuovaMalattiaStripMenuItem_Click")
         Periodo(scheda, New Date(2024, 1, 10), New Date(2024, 1, 20), 0)
         Assert.Equal("11", Controllo(Of TextBox)(scheda, "TextBox1").Text)
-        Salva(scheda)
+        Conferma(scheda, "Button1")
 
         ' The next day forces a continuation; a hospital stay, so a new row joined to the last.
         scheda = Apri("NuovaMalattiaStripMenuItem_Click")
         Periodo(scheda, New Date(2024, 1, 21), New Date(2024, 2, 15), 1)
         Assert.True(Controllo(Of RadioButton)(scheda, "RadioButton2").Checked)
-        Salva(scheda)
+        Conferma(scheda, "Button1")
 
         Dim righe As DataTable = Leggi("SELECT CodTipoAssenza, Pagati_100, BonusOspedale, FlagProseguimento, TotPagabili_100 FROM MALATTIE ORDER BY DataInizio")
         Assert.Equal({"M", 11S, 0S, "N", 214S}, righe.Rows(0).ItemArray)
@@ -66,7 +60,7 @@ Public Class MalattieTests
         Dim scheda As GestioneMalattieForm = Apri("MalattiePregresseToolStripMenuItem_Click")
         Periodo(scheda, New Date(2013, 3, 5), New Date(2013, 3, 10), 0)
         Controllo(Of TextBox)(scheda, "TextBox2").Text = "2"
-        Salva(scheda)
+        Conferma(scheda, "Button1")
 
         Dim riga As DataRow = Leggi("SELECT CodTipoAssenza, Pagati_100, Pagati_50 FROM MALATTIE").Rows(0)
         Assert.Equal({"m", 4S, 2S}, riga.ItemArray)
@@ -83,7 +77,7 @@ Public Class MalattieTests
         Dim scheda As GestioneMalattieForm = Apri("ModMalattiaToolStripMenuItem_Click")
         Assert.Equal("11", Controllo(Of TextBox)(scheda, "TextBox1").Text)
         Controllo(Of DateTimePicker)(scheda, "DateTimePicker2").Value = New Date(2024, 1, 31)
-        Salva(scheda)
+        Conferma(scheda, "Button1")
 
         Dim righe As DataTable = Leggi("SELECT DataInizio, DataFine, DataFine-DataInizio+1, Pagati_100, TotPagabili_100 FROM MALATTIE ORDER BY DataInizio")
         Assert.Equal(2, righe.Rows.Count)
@@ -98,8 +92,7 @@ Public Class MalattieTests
         Assert.False(Controllo(Of DateTimePicker)(scheda, "DateTimePicker1").Enabled)
         Assert.Equal(New Date(2024, 5, 2), Controllo(Of DateTimePicker)(scheda, "DateTimePicker1").Value.Date)
 
-        Dim cancella As Button = Controllo(Of Button)(scheda, "Button3")
-        Rispondi(AddressOf cancella.PerformClick, DialogResult.Yes, DialogResult.OK)
+        Conferma(scheda, "Button3")
         Dim restano As DataTable = Leggi("SELECT DataInizio FROM MALATTIE")
         Assert.Equal(1, restano.Rows.Count)
         Assert.Equal(New Date(2024, 1, 10), restano.Rows(0)(0))

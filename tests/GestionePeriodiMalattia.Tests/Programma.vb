@@ -69,6 +69,12 @@ Friend Module Programma
         Assert.Equal(risposte.Length, numero)
     End Sub
 
+    ' A button of the form clicked, as Salva or Cancella: its confirmation answered Yes, then the
+    ' result box OK.
+    Friend Sub Conferma(ByVal modulo As Form, ByVal pulsante As String)
+        Rispondi(AddressOf Controllo(Of Button)(modulo, pulsante).PerformClick, DialogResult.Yes, DialogResult.OK)
+    End Sub
+
     Friend Function Voce(ByVal nome As String) As ToolStripItem
         Return CType(Membro(Modulo(Of MainMdiForm)(), nome), ToolStripItem)
     End Function
