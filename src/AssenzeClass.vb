@@ -218,7 +218,7 @@ Public Class AssenzeClass
         Next
         If counter > 0 Then
             If assenzeList(counter - 1).FlagDatiAction.Equals("D") Then
-                assenzeList(counter - 2).IsAssenzaUnica = True
+                If counter > 1 Then assenzeList(counter - 2).IsAssenzaUnica = True
             Else
                 assenzeList(counter - 1).IsAssenzaUnica = True
             End If

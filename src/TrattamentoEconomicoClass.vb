@@ -61,7 +61,7 @@ Public Class TrattamentoEconomicoClass
 
             If elencoAssenze(indice).FlagDatiAction.Equals("") Then
 
-                GiorniAttribuitiBonusOspedale = 0
+                GiorniAttribuitiBonusOspedale += elencoAssenze(indice).GiorniPagatiBonusOspedale
 
                 ' From 2013, days already paid at 100%, 66% and 50% all count against the 100%
                 ' allowance. The first entry is seeded with GiorniCumulati.
@@ -87,7 +87,7 @@ Public Class TrattamentoEconomicoClass
                 End If
 
                 If elencoAssenze(indice).DurataTotale < 6 And elencoAssenze(indice).CodTipoAssenza.ToUpper.Equals("M") And elencoAssenze(indice).IsAssenzaUnica Then
-                    If elencoAssenze(indice).IsProseguimento Then
+                    If elencoAssenze(indice).IsProseguimento And indice > 0 Then
                         If elencoAssenze(indice - 1).CodTipoAssenza.ToUpper.Equals("M") Then
                             anno_ev_precedente += 1
                         End If
@@ -254,7 +254,7 @@ Public Class TrattamentoEconomicoClass
                 GiorniPagati_50 += giorni_50_totali
                 GiorniPagati_66 += giorni_66_totali
                 GiorniPagati_80 += giorni_80_totali
-                GiorniPagati_100 += giorni_100
+                GiorniPagati_100 += giorni_100 + giorni_66_totali + giorni_50_totali
 
                 GiorniAttribuitiBonusOspedale += giorni_pagati_bonusOspedale
 

@@ -55,6 +55,31 @@ Public Class MalattieTests
         Assert.Equal("328", Controllo(Of Label)(scheda, "Label25").Text)
     End Sub
 
+    ' A new event that is not a continuation, saved after the events already stored.
+    Private Function NuovoNonProseguimento(ByVal inizio As Date, ByVal fine As Date, ByVal motivazione As Integer) As DataRow
+        Dim scheda As GestioneMalattieForm = Apri("NuovaMalattiaStripMenuItem_Click")
+        Periodo(scheda, inizio, fine, motivazione)
+        Controllo(Of RadioButton)(scheda, "RadioButton1").Checked = True
+        Conferma(scheda, "Button1")
+        Return Leggi("SELECT BonusOspedale, Pagati_100 FROM MALATTIE WHERE DataInizio=?", inizio).Rows(0)
+    End Function
+
+    <Fact>
+    Public Sub Nuovo_evento_dopo_un_proseguimento_iniziato_prima_del_triennio()
+        ' The window ending 06/03/2024 starts 07/03/2021: its first row continues an event left out.
+        NuovoEvento(m_id, "M", New Date(2021, 3, 1), New Date(2021, 3, 3), 3)
+        NuovoEvento(m_id, "M", New Date(2021, 3, 8), New Date(2021, 3, 10), 3, "S")
+        Assert.Equal({0S, 2S}, NuovoNonProseguimento(New Date(2024, 3, 5), New Date(2024, 3, 6), 0).ItemArray)
+    End Sub
+
+    <Fact>
+    Public Sub Nuovo_ricovero_ha_solo_il_bonus_ospedale_rimasto()
+        ' 46 of the 61 bonus days went to a stay that ended less than 62 days before: 15 are left.
+        NuovoEvento(m_id, "O", New Date(2024, 1, 1), New Date(2024, 2, 15))
+        Esegui("UPDATE MALATTIE SET BonusOspedale=46")
+        Assert.Equal({15S, 16S}, NuovoNonProseguimento(New Date(2024, 3, 1), New Date(2024, 3, 31), 1).ItemArray)
+    End Sub
+
     <Fact>
     Public Sub Evento_pregresso_salvato_in_minuscolo_con_i_giorni_al_50()
         Dim scheda As GestioneMalattieForm = Apri("MalattiePregresseToolStripMenuItem_Click")
@@ -121,6 +146,11 @@ Public Class MalattieTests
         elenco = New AssenzeClass().ElaboraAssenze(New List(Of AssenzaDTO) From {Nuova(New Date(2024, 1, 20), New Date(2024, 1, 22), "M"), Nuova(New Date(2024, 1, 23), New Date(2024, 1, 30), "A")})
         Assert.False(elenco(1).IsProseguimento)
         Assert.Equal({False, True}, elenco.Select(Function(a) a.IsUltimoEvento).ToArray())
+
+        ' A list whose only row is to be deleted.
+        Dim sola As AssenzaDTO = Nuova(New Date(2024, 2, 1), New Date(2024, 2, 3), "M")
+        sola.FlagDatiAction = "D"
+        Assert.Single(New AssenzeClass().ElaboraAssenze(New List(Of AssenzaDTO) From {sola}))
     End Sub
 
     <Fact>

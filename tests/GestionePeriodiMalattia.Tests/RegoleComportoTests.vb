@@ -71,18 +71,24 @@ Public Class RegoleComportoTests
         Assert.Equal(0, elenco(0).GiorniPagati_100)
     End Sub
 
-    <Theory>
-    <InlineData(3, 3, 0)>
-    <InlineData(4, 0, 3)>
-    Public Sub Trattamento_penalizza_le_malattie_brevi_oltre_la_terza_dell_anno(ByVal precedenti As Integer, ByVal giorni66 As Integer, ByVal giorni50 As Integer)
-        ' Short "M" events already stored this year (FlagDatiAction ""), then a new 4-day one.
+    ' Short "M" events already stored this year (FlagDatiAction ""), each paid 3 days at 100%.
+    Private Shared Function BreviSalvate(ByVal numero As Integer) As List(Of AssenzaDTO)
         Dim elenco As New List(Of AssenzaDTO)
-        For i As Integer = 0 To precedenti - 1
+        For i As Integer = 0 To numero - 1
             Dim breve As AssenzaDTO = Assenza("M", New Date(2024, 2 + i, 1), New Date(2024, 2 + i, 3))
             breve.FlagDatiAction = ""
             breve.GiorniPagati_100 = 3
             elenco.Add(breve)
         Next
+        Return elenco
+    End Function
+
+    <Theory>
+    <InlineData(3, 3, 0)>
+    <InlineData(4, 0, 3)>
+    Public Sub Trattamento_penalizza_le_malattie_brevi_oltre_la_terza_dell_anno(ByVal precedenti As Integer, ByVal giorni66 As Integer, ByVal giorni50 As Integer)
+        ' Short events already stored, then a new 4-day one.
+        Dim elenco As List(Of AssenzaDTO) = BreviSalvate(precedenti)
         elenco.Add(Assenza("M", New Date(2024, 9, 1), New Date(2024, 9, 4)))
         Call New TrattamentoEconomicoClass().CalcolaTrattamentoEconomico(Comporto(New Date(2010, 1, 1), elenco), elenco)
         Dim ultima As AssenzaDTO = elenco(elenco.Count - 1)
@@ -90,6 +96,20 @@ Public Class RegoleComportoTests
         Assert.Equal(giorni66, ultima.GiorniPagati_66)
         Assert.Equal(giorni50, ultima.GiorniPagati_50)
         Assert.Equal(1, ultima.GiorniPagati_100)
+    End Sub
+
+    <Fact>
+    Public Sub Trattamento_conta_i_giorni_penalizzati_nei_100_gia_usati()
+        ' 200 cumulated days and three stored short events: 209 of the 214 days at 100% are used.
+        ' The fourth short event gets 3 days at 66% and 1 at 100%, which leave 1 for the next one.
+        Dim elenco As List(Of AssenzaDTO) = BreviSalvate(3)
+        elenco(0).GiorniCumulati = 200
+        elenco.Add(Assenza("M", New Date(2024, 5, 1), New Date(2024, 5, 4)))
+        elenco.Add(Assenza("M", New Date(2024, 5, 10), New Date(2024, 5, 20)))
+        Call New TrattamentoEconomicoClass().CalcolaTrattamentoEconomico(Comporto(New Date(2010, 1, 1), elenco), elenco)
+        Assert.Equal({3, 1}, {elenco(3).GiorniPagati_66, elenco(3).GiorniPagati_100})
+        Assert.Equal(0, elenco(4).GiorniPagati_100)
+        Assert.Equal(8, elenco(4).GiorniPagati_80)
     End Sub
 
 End Class
