@@ -49,10 +49,11 @@ Public Class CalcoloAssenze
             assenza.Durata = assenza.DataFine.Subtract(assenza.DataInizio).Days + 1
             assenza.DurataTotale = assenza.Durata
             assenza.CodTipoAssenza = row(2)
+            assenza.IsProseguimento = IIf(row(3).Equals("S"), True, False)
             assenza.IsAssenzaUnica = False
             assenze.Add(assenza)
-            ' The trace is written before the rows are linked, so the continuation and gap fields
-            ' show their default values.
+            ' The trace is written before the rows are linked, so the continuation field shows the
+            ' stored flag and the gap field its default value.
             Console.WriteLine(assenza.DataInizio & " - " & assenza.DataFine & " - " & assenza.Durata.ToString.PadLeft(2) & " - " & assenza.IsProseguimento.ToString.PadLeft(5) & " - " & assenza.DataInizioTotale.ToString.PadLeft(10) & " - " & assenza.DurataTotale.ToString.PadLeft(2) & " - " & assenza.GiorniInterruzione.ToString.PadLeft(2) & " - " & assenza.IsAssenzaUnica)
         Next
         Console.WriteLine(" ")
@@ -100,7 +101,7 @@ Public Class CalcoloAssenze
 
                 If found Then
                     assenze(counter).IsProseguimento = True
-                    assenze(counter).DataInizioTotale = assenzaOld.DataInizio
+                    assenze(counter).DataInizioTotale = assenzaOld.DataInizioTotale
                     assenze(counter).DurataTotale = row.Durata + assenzaOld.DurataTotale
                     assenze(counter).GiorniInterruzione = 0
                 Else
