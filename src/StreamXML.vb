@@ -192,7 +192,7 @@ Public Class StreamXML
 
             xmlDoc.InsertBefore(xmlDec, xmlDoc.DocumentElement)
         Catch ex As Exception
-
+            Throw
         Finally
             If gConn.State = ConnectionState.Open Then
                 gConn.Close()
@@ -701,6 +701,7 @@ Public Class StreamXML
             gComm.Fill(dt)
 
         Catch ex As Exception
+            Throw
         End Try
         Return dt
     End Function
