@@ -134,9 +134,9 @@ Public Class MainMdiForm
             ' Retrieve the directory security
             Dim DirAC As DirectorySecurity = Dir.GetAccessControl()
 
-            ' add a new rule that everyone can change the contents of the 
+            ' add a new rule that the user running the program can change the contents of the
             ' directory
-            Dim Rule As New FileSystemAccessRule("Everyone", _
+            Dim Rule As New FileSystemAccessRule(Security.Principal.WindowsIdentity.GetCurrent().Name, _
  FileSystemRights.Modify, AccessControlType.Allow)
 
             DirAC.AddAccessRule(Rule)
@@ -146,7 +146,7 @@ Public Class MainMdiForm
 
             Dim fAC As FileSecurity
             fAC = File.GetAccessControl(Application.StartupPath & "\gestmalattie.mdb")
-            fAC.AddAccessRule(New FileSystemAccessRule("Everyone", FileSystemRights.Modify, AccessControlType.Allow))
+            fAC.AddAccessRule(New FileSystemAccessRule(Security.Principal.WindowsIdentity.GetCurrent().Name, FileSystemRights.Modify, AccessControlType.Allow))
             System.IO.File.SetAccessControl(Application.StartupPath & "\gestmalattie.mdb", fAC)
         Catch ex As Exception
 
