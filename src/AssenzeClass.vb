@@ -10,12 +10,12 @@ Public Class AssenzeClass
 
     Public Function CalcolaAssenze(ByVal idDipendente As Integer, ByVal DataFineUltimaAssenza As Date) As List(Of AssenzaDTO)
         Dim listAssenze As New List(Of AssenzaDTO)
-        Dim dt As New DataTable
-        ' Although named as an end date, this is the first day of the three-year window that ends
-        ' on DataFineUltimaAssenza. For example, 10/03/2024 gives 11/03/2021.
-        Dim DataFineTriennio As Date = DataFineUltimaAssenza.AddYears(-3).AddDays(1)
+        Dim dt As DataTable
+        ' The first day of the three-year window that ends on DataFineUltimaAssenza. For example,
+        ' 10/03/2024 gives 11/03/2021.
+        Dim DataInizioTriennio As Date = DataFineUltimaAssenza.AddYears(-3).AddDays(1)
         ' Dates are compared as yyyyMMdd text, so the text order matches the date order.
-        Dim strSQL As String = "SELECT DataInizio, DataFine, Pagati_100, Pagati_80, Pagati_66, Pagati_50, CodTipoAssenza FROM MALATTIE WHERE CodTipoAssenza <> 'A' AND IdDipendente=" & idDipendente & " AND Format(DataFine,'yyyyMMdd') < '" & Format(DataFineTriennio, "yyyyMMdd") & "'" & "ORDER BY DataInizio"
+        Dim strSQL As String = "SELECT DataInizio, DataFine, Pagati_100, Pagati_80, Pagati_66, Pagati_50, CodTipoAssenza FROM MALATTIE WHERE CodTipoAssenza <> 'A' AND IdDipendente=" & idDipendente & " AND Format(DataFine,'yyyyMMdd') < '" & Format(DataInizioTriennio, "yyyyMMdd") & "'" & "ORDER BY DataInizio"
         Dim dad As OleDbDataAdapter = New OleDbDataAdapter(strSQL, gConn)
         Dim contaInizioAssenza As Integer = 0
         Dim giorniAlPrimoRiscalcolo As Integer = 0
@@ -34,12 +34,12 @@ Public Class AssenzeClass
                     dataFineMalattiaSalto = CDate(row(1))
                 End If
 
-                If row(0) < DataFineTriennio Then
+                If row(0) < DataInizioTriennio Then
                     giorniAlPrimoRiscalcolo += row(2) + row(3) + row(4) + row(5)
                 End If
             Else
                 '14/7/2022
-                If row(0) < DataFineTriennio Then
+                If row(0) < DataInizioTriennio Then
                     ' A start 61 or more days after the end of the previous counted absence
                     ' restarts the running count. For example, an end of 01/01 and a start of
                     ' 03/03 in a non-leap year reset it.
@@ -47,8 +47,8 @@ Public Class AssenzeClass
                         giorniAlPrimoRiscalcolo = 0
                     End If
                     giorniAlPrimoRiscalcolo += (row(2) + row(3) + row(4) + row(5))
-                    If row(1) > DataFineTriennio Then
-                        giorniAlPrimoRiscalcolo -= (row(1).Subtract(DataFineTriennio).Days + 1)
+                    If row(1) > DataInizioTriennio Then
+                        giorniAlPrimoRiscalcolo -= (row(1).Subtract(DataInizioTriennio).Days + 1)
                     End If
 
                     If row(6).ToString.Equals("A") = False Then
@@ -73,7 +73,7 @@ Public Class AssenzeClass
         Next
 
         '10-08-2016 NUOVO TRACCIATO 
-        strSQL = "SELECT DataInizio, DataFine, MALATTIE.CodTipoAssenza, BonusOspedale, BonusMalattia, Pagati_100, Pagati_50, Penalizzati_100, Penalizzati_50, FlagProseguimento, IdMalattia, Non_Pagati,TipoAssenza, FlagPenalizzazione, Pagati_80, Pagati_66  FROM MALATTIE INNER JOIN TIPOASSENZA On MALATTIE.CodTipoAssenza=TIPOASSENZA.CodTipoAssenza WHERE IdDipendente=" & idDipendente & " AND Format(DataFine,'yyyyMMdd') >= '" & Format(DataFineTriennio, "yyyyMMdd") & "'" & " ORDER BY DataInizio"
+        strSQL = "SELECT DataInizio, DataFine, MALATTIE.CodTipoAssenza, BonusOspedale, BonusMalattia, Pagati_100, Pagati_50, Penalizzati_100, Penalizzati_50, FlagProseguimento, IdMalattia, Non_Pagati,TipoAssenza, FlagPenalizzazione, Pagati_80, Pagati_66  FROM MALATTIE INNER JOIN TIPOASSENZA On MALATTIE.CodTipoAssenza=TIPOASSENZA.CodTipoAssenza WHERE IdDipendente=" & idDipendente & " AND Format(DataFine,'yyyyMMdd') >= '" & Format(DataInizioTriennio, "yyyyMMdd") & "'" & " ORDER BY DataInizio"
 
         Dim assenza As AssenzaDTO
         dad = New OleDbDataAdapter(strSQL, gConn)
@@ -88,10 +88,10 @@ Public Class AssenzeClass
             assenza.DataInizio = CDate(row(0))
             ' An absence that straddles the window start is clipped to the window. Its real start
             ' is kept in DataInizioEffettiva.
-            If assenza.DataInizio < DataFineTriennio Then
+            If assenza.DataInizio < DataInizioTriennio Then
                 assenza.IsAssenzaDivisa = True
                 assenza.DataInizioEffettiva = assenza.DataInizio
-                assenza.DataInizio = DataFineTriennio
+                assenza.DataInizio = DataInizioTriennio
             End If
             assenza.DataInizioTotale = assenza.DataInizio
             assenza.DataFine = CDate(row(1))
@@ -107,12 +107,12 @@ Public Class AssenzeClass
             assenza.GiorniPagati_66 = row(15)
             assenza.GiorniPagati_50 = row(6)
             assenza.GiorniPagati_0 = row(11)
-            assenza.IsProseguimento = IIf(row(9).Equals("S"), True, False)
+            assenza.IsProseguimento = row(9).Equals("S")
             'NUOVO PARTIUCOLA 
             assenza.IdMalattia = row(10)
 
             assenza.IsAssenzaUnica = False
-            assenza.IsPenalizzazione = IIf(row(13).Equals("S"), True, False)
+            assenza.IsPenalizzazione = row(13).Equals("S")
             'ALGORITMO SMALTIMENTO GIORNI 
             If assenza.IsAssenzaDivisa Then
                 ' The days before the window start are worked out as the full span minus the
@@ -209,7 +209,6 @@ Public Class AssenzeClass
                 assenzeList(counter).DurataTotale = row.Durata
             End If
 
-            oldRecord = New AssenzaDTO
             ' Only dates, durations, GiorniInterruzione, IsAssenzaUnica and the type code are
             ' copied. IsProseguimento and FlagDatiAction are not carried into the comparison.
             oldRecord = cloneAssenza(row)
@@ -276,7 +275,7 @@ Public Class AssenzeClass
     ''' </summary>
     Public Function GetUltimaAssenza(ByVal idDipendente As Integer) As AssenzaDTO
         Dim ultimaAssenza As New AssenzaDTO
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Try
             gConn.Open()
             Dim strSQL As String = "SELECT TOP 1 DataInizio, DataFine, CodTipoAssenza, BonusOspedale, BonusMalattia, Pagati_100, Pagati_50, Penalizzati_100,Penalizzati_50, Non_Pagati, FlagProseguimento, IdMalattia, Pagati_80, Pagati_66 FROM MALATTIE WHERE IdDipendente=" & idDipendente & " ORDER BY DataFine DESC"
@@ -296,7 +295,7 @@ Public Class AssenzeClass
 
                 ultimaAssenza.GiorniPagati_50 = row(6)
                 ultimaAssenza.GiorniPagati_0 = row(9)
-                ultimaAssenza.IsProseguimento = IIf(row(10).Equals("S"), True, False)
+                ultimaAssenza.IsProseguimento = row(10).Equals("S")
             Next
         Catch ex As Exception
             GetUltimaAssenza = Nothing

@@ -25,7 +25,7 @@ Public Class CalcoloAssenze
         ' 11/03/2021.
         Dim DataInizioTriennio As Date = dataFineTriennio.AddYears(-3).AddDays(1)
 
-        Dim dt As New DataTable
+        Dim dt As DataTable
         ' Takes every absence ending on or after the window start, type "A" included, in start
         ' order.
         Dim strSQL As String = "SELECT Format(DataInizio,'dd/MM/yyyy') AS DataInizio, Format(DataFine,'dd/MM/yyyy') AS DataFine, CodTipoAssenza, FlagProseguimento  FROM MALATTIE WHERE IdDipendente=" & idDipendente & " AND Format(DataFine,'yyyyMMdd') >= '" & Format(DataInizioTriennio, "yyyyMMdd") & "'" & " ORDER BY DataInizio"
@@ -49,7 +49,7 @@ Public Class CalcoloAssenze
             assenza.Durata = assenza.DataFine.Subtract(assenza.DataInizio).Days + 1
             assenza.DurataTotale = assenza.Durata
             assenza.CodTipoAssenza = row(2)
-            assenza.IsProseguimento = IIf(row(3).Equals("S"), True, False)
+            assenza.IsProseguimento = row(3).Equals("S")
             assenza.IsAssenzaUnica = False
             assenze.Add(assenza)
             ' The trace is written before the rows are linked, so the continuation field shows the
@@ -117,7 +117,6 @@ Public Class CalcoloAssenze
 
             End If
 
-            assenzaOld = New AssenzaDTO
             assenzaOld = cloneAssenza(row)
 
             counter += 1
