@@ -31,17 +31,17 @@ Public Class TrattamentoEconomicoClass
 
         Dim giorni_fruiti As Integer = 0
         Dim giorni_pagati As Integer = 0
-        Dim anno_ev_precedente As Integer = 0
+        Dim eventi_brevi_anno As Integer = 0
         Dim isFine2012 As Boolean = False
-        Dim giorno_corrente As Integer = 0
-        Dim indice_partenza As Integer
+        Dim anno_corrente As Integer = 0
+        Dim indice_ultimo As Integer
 
         ' The list must not be empty. A last entry flagged "D" is left out of the loop.
-        indice_partenza = elencoAssenze.Count - 1
+        indice_ultimo = elencoAssenze.Count - 1
             If elencoAssenze(elencoAssenze.Count - 1).FlagDatiAction.Equals("D") Then
-                indice_partenza = elencoAssenze.Count - 2
+                indice_ultimo = elencoAssenze.Count - 2
             End If
-        For indice As Integer = 0 To indice_partenza
+        For indice As Integer = 0 To indice_ultimo
 
             If indice > 0 Then
                 ' A gap of 62 days or more from the previous end starts a new count. Example: an
@@ -52,11 +52,10 @@ Public Class TrattamentoEconomicoClass
                 End If
             End If
 
-            ' giorno_corrente holds a year, so the count of short events restarts with each
-            ' calendar year.
-            If Year(elencoAssenze(indice).DataInizio) <> giorno_corrente Then
-                anno_ev_precedente = 0
-                giorno_corrente = Year(elencoAssenze(indice).DataInizio)
+            ' The count of short events restarts with each calendar year.
+            If Year(elencoAssenze(indice).DataInizio) <> anno_corrente Then
+                eventi_brevi_anno = 0
+                anno_corrente = Year(elencoAssenze(indice).DataInizio)
             End If
 
             If elencoAssenze(indice).FlagDatiAction.Equals("") Then
@@ -89,10 +88,10 @@ Public Class TrattamentoEconomicoClass
                 If elencoAssenze(indice).DurataTotale < 6 And elencoAssenze(indice).CodTipoAssenza.ToUpper.Equals("M") And elencoAssenze(indice).IsAssenzaUnica Then
                     If elencoAssenze(indice).IsProseguimento And indice > 0 Then
                         If elencoAssenze(indice - 1).CodTipoAssenza.ToUpper.Equals("M") Then
-                            anno_ev_precedente += 1
+                            eventi_brevi_anno += 1
                         End If
                     Else
-                        anno_ev_precedente += 1
+                        eventi_brevi_anno += 1
                     End If
 
                 End If
@@ -122,7 +121,7 @@ Public Class TrattamentoEconomicoClass
                     ' A penalty applies once at least three earlier short "M" events fall in the
                     ' same year. Once set, the flag carries into later absences of this call, and
                     ' only the pre-2013 branch clears it.
-                    If anno_ev_precedente > 2 And elencoAssenze(indice).DurataTotale < 6 And elencoAssenze(indice).CodTipoAssenza.ToUpper.Equals("M") And elencoAssenze(indice).IsAssenzaUnica Then
+                    If eventi_brevi_anno > 2 And elencoAssenze(indice).DurataTotale < 6 And elencoAssenze(indice).CodTipoAssenza.ToUpper.Equals("M") And elencoAssenze(indice).IsAssenzaUnica Then
                         If elencoAssenze(indice).IsProseguimento Then
                             If elencoAssenze(indice - 1).CodTipoAssenza.ToUpper.Equals("M") Then
                                 flag_penalizzazione = True
@@ -148,7 +147,7 @@ Public Class TrattamentoEconomicoClass
 
                     ' The days at 50% given for a past event, the last of the list, are taken out
                     ' of its days before the split.
-                    If indice = indice_partenza Then
+                    If indice = indice_ultimo Then
                         giorni_rimasti -= giorni_pregressi_50
                     End If
 
@@ -177,7 +176,7 @@ Public Class TrattamentoEconomicoClass
                     If giorni_rimasti > 0 And flag_penalizzazione Then
                         ' With exactly three earlier events the first 3 days are paid at 66%, with
                         ' more at 50%. Either way they also use up the 100% allowance.
-                        If anno_ev_precedente = 3 Then
+                        If eventi_brevi_anno = 3 Then
                             If giorni_rimasti >= 3 Then
                                 giorni_66_totali = 3
                                 giorni_rimasti -= 3
@@ -238,7 +237,7 @@ Public Class TrattamentoEconomicoClass
 
                 End If
 
-                If indice = indice_partenza Then
+                If indice = indice_ultimo Then
                     giorni_50_totali += giorni_pregressi_50
                 End If
 
