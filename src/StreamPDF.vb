@@ -42,7 +42,6 @@ Public Class StreamPDF
         fopDriver.run()
         Dim buffer As Byte() = ToByteArray(out.toByteArray())
 
-        Dim msArg As New MemoryStream(buffer)
         Return buffer
     End Function
     Private Shared Function ToSByteArray(ByVal source As Byte()) As SByte()

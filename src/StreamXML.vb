@@ -17,13 +17,11 @@ Public Class StreamXML
         Dim xmlDec As XmlDeclaration
         Dim xmlElem As XmlElement
         Dim newElem As XmlElement
-        Dim xmlNode As XmlNode
         Dim testo As String
 
         xmlDec = xmlDoc.CreateXmlDeclaration("1.0", "windows-1252", Nothing)
         newElem = xmlDoc.CreateElement("Report")
         xmlDoc.AppendChild(newElem)
-        xmlNode = xmlDoc.SelectSingleNode("Report")
 
         xmlElem = xmlDoc.CreateElement("Titolo")
         xmlDoc.DocumentElement.AppendChild(xmlElem)
@@ -71,7 +69,6 @@ Public Class StreamXML
         Dim xmlDec As XmlDeclaration
         Dim xmlElem As XmlElement
         Dim newElem As XmlElement
-        Dim xmlNode As XmlNode
         Dim testo As String
         Dim gConn As OleDb.OleDbConnection
         Dim ElencoMalattieDT As DataTable
@@ -79,7 +76,6 @@ Public Class StreamXML
         xmlDec = xmlDoc.CreateXmlDeclaration("1.0", "windows-1252", Nothing)
         newElem = xmlDoc.CreateElement("Report")
         xmlDoc.AppendChild(newElem)
-        xmlNode = xmlDoc.SelectSingleNode("Report")
 
         xmlElem = xmlDoc.CreateElement("Titolo")
         xmlDoc.DocumentElement.AppendChild(xmlElem)
@@ -101,7 +97,6 @@ Public Class StreamXML
 
             If Not DipendentiDT.Equals(Nothing) Then
                 Dim colore As String = "black"
-                Dim penalizzazione As Integer = 0
                 For Each row As DataRow In DipendentiDT.Rows
                     ' Index 0 of each employee row is the id passed to the query. Indexes 1 to 6
                     ' are the personal fields written below, with the hire date at 5.
@@ -215,19 +210,17 @@ Public Class StreamXML
         Dim xmlDec As XmlDeclaration
         Dim xmlElem As XmlElement
         Dim newElem As XmlElement
-        Dim xmlNode As XmlNode
         Dim testo As String
         Dim inizio As Date
         Dim ElencoMalattieDT As DataTable
         Dim colore As String
-        Dim penalizzazione As Integer
+        Dim giorni_cumulati As Integer
         Dim gConn As OleDb.OleDbConnection
         Dim dataFineMalattiaPrecedente As Date
 
         xmlDec = xmlDoc.CreateXmlDeclaration("1.0", "windows-1252", Nothing)
         newElem = xmlDoc.CreateElement("Report")
         xmlDoc.AppendChild(newElem)
-        xmlNode = xmlDoc.SelectSingleNode("Report")
 
         xmlElem = xmlDoc.CreateElement("Titolo")
         xmlDoc.DocumentElement.AppendChild(xmlElem)
@@ -275,7 +268,7 @@ Public Class StreamXML
         ' itself.
         ElencoMalattieDT = GetElencoMalattie(idDipendente, inizio, fine, gConn)
         colore = "black"
-        penalizzazione = 0
+        giorni_cumulati = 0
 
         Dim xmlTable As XmlElement
         Dim xmlRow As XmlElement
@@ -317,7 +310,7 @@ Public Class StreamXML
                 ' The count sums indexes 7 to 10, the 100%, 80%, 66% and 50% paid days. Bonus days
                 ' at indexes 5 and 6 never enter it. Rows are taken in the order the query returns
                 ' them, and each start is compared with the end of the previous counted row.
-                penalizzazione = rowMalattia(7) + rowMalattia(8) + rowMalattia(9) + rowMalattia(10)
+                giorni_cumulati = rowMalattia(7) + rowMalattia(8) + rowMalattia(9) + rowMalattia(10)
             Else
                 ' A gap of 62 days or more between the end of the last non-"A" absence and this
                 ' start restarts the cumulative count with this row's paid days; a shorter gap
@@ -325,9 +318,9 @@ Public Class StreamXML
                 ' with the previous end on 1 January 2014, AddDays(62) gives 4 March, so a start
                 ' on 4 March restarts and a start on 3 March adds.
                 If dataFineMalattiaPrecedente.AddDays(62) <= rowMalattia(0) Or Year(rowMalattia(0)) < 2013 Then
-                    penalizzazione = rowMalattia(7) + rowMalattia(8) + rowMalattia(9) + rowMalattia(10)
+                    giorni_cumulati = rowMalattia(7) + rowMalattia(8) + rowMalattia(9) + rowMalattia(10)
                 Else
-                    penalizzazione = penalizzazione + (rowMalattia(7) + rowMalattia(8) + rowMalattia(9) + rowMalattia(10))
+                    giorni_cumulati = giorni_cumulati + (rowMalattia(7) + rowMalattia(8) + rowMalattia(9) + rowMalattia(10))
                 End If
 
                 If Not rowMalattia(3).ToString.Equals("A") Then
@@ -338,7 +331,7 @@ Public Class StreamXML
 
             ' The zeroing comes after the gap test, so the row after a pre-2013 absence starts its
             ' count from its own paid days.
-            If Year(rowMalattia(0)) < 2013 Then penalizzazione = 0
+            If Year(rowMalattia(0)) < 2013 Then giorni_cumulati = 0
 
             xmlRow = xmlDoc.CreateElement("Riga")
             xmlRow.SetAttribute("Testata", "N")
@@ -357,7 +350,7 @@ Public Class StreamXML
             If Year(rowMalattia(0)) < 2013 Or rowMalattia(3).ToString.Equals("A") Then
                 xmlRow.AppendChild(AddColonna(xmlDoc, "#ffffff", "1", "", colore))
             Else
-                xmlRow.AppendChild(AddColonna(xmlDoc, "#ffffff", "1", penalizzazione, colore))
+                xmlRow.AppendChild(AddColonna(xmlDoc, "#ffffff", "1", giorni_cumulati, colore))
             End If
 
             If rowMalattia(3).ToUpper.Equals("A") Then
@@ -448,13 +441,11 @@ Public Class StreamXML
         Dim xmlDec As XmlDeclaration
         Dim xmlElem As XmlElement
         Dim newElem As XmlElement
-        Dim xmlNode As XmlNode
         Dim testo As String
 
         xmlDec = xmlDoc.CreateXmlDeclaration("1.0", "windows-1252", Nothing)
         newElem = xmlDoc.CreateElement("Report")
         xmlDoc.AppendChild(newElem)
-        xmlNode = xmlDoc.SelectSingleNode("Report")
 
         xmlElem = xmlDoc.CreateElement("Titolo")
         xmlDoc.DocumentElement.AppendChild(xmlElem)
@@ -535,7 +526,7 @@ Public Class StreamXML
 
         If Not ElencoAssenze.Equals(Nothing) Then
             Dim colore As String = "black"
-            Dim penalizzazione As Integer = 0
+            Dim giorni_cumulati As Integer = 0
 
             Dim xmlTable As XmlElement
             Dim xmlRow As XmlElement
@@ -588,16 +579,16 @@ Public Class StreamXML
                     End If
                     ' Here the first absence's count also includes its GiorniCumulati value; later
                     ' rows never add it.
-                    penalizzazione = ass.GiorniCumulati + ass.GiorniPagati_100 + ass.GiorniPagati_80 + ass.GiorniPagati_66 + ass.GiorniPagati_50
+                    giorni_cumulati = ass.GiorniCumulati + ass.GiorniPagati_100 + ass.GiorniPagati_80 + ass.GiorniPagati_66 + ass.GiorniPagati_50
 
                 Else
                     ' This is the same 62-day rule as the list by date range, without the pre-2013
                     ' test. Pre-2013 rows are zeroed just below instead, which gives the next row
                     ' the same fresh start.
                     If dataFineMalattiaPrecedente.AddDays(62) <= ass.DataInizio Then
-                        penalizzazione = ass.GiorniPagati_100 + ass.GiorniPagati_80 + ass.GiorniPagati_66 + ass.GiorniPagati_50
+                        giorni_cumulati = ass.GiorniPagati_100 + ass.GiorniPagati_80 + ass.GiorniPagati_66 + ass.GiorniPagati_50
                     Else
-                        penalizzazione = penalizzazione + (ass.GiorniPagati_100 + ass.GiorniPagati_80 + ass.GiorniPagati_66 + ass.GiorniPagati_50)
+                        giorni_cumulati = giorni_cumulati + (ass.GiorniPagati_100 + ass.GiorniPagati_80 + ass.GiorniPagati_66 + ass.GiorniPagati_50)
                     End If
                     If Not ass.CodTipoAssenza.Equals("A") Then
                         dataFineMalattiaPrecedente = ass.DataFine
@@ -605,7 +596,7 @@ Public Class StreamXML
                 End If
 
                 If Year(ass.DataInizio) < 2013 Then
-                    penalizzazione = 0
+                    giorni_cumulati = 0
                 End If
 
                 ' Every absence has already passed through the count above. TRATTAMENTO only hides
@@ -644,7 +635,7 @@ Public Class StreamXML
                     If Year(ass.DataInizio) < 2013 Or ass.CodTipoAssenza.Equals("A") Then
                         xmlRow.AppendChild(AddColonna(xmlDoc, colorebg, "1", "", colore))
                     Else
-                        xmlRow.AppendChild(AddColonna(xmlDoc, colorebg, "1", penalizzazione, colore))
+                        xmlRow.AppendChild(AddColonna(xmlDoc, colorebg, "1", giorni_cumulati, colore))
                     End If
 
                     If ass.CodTipoAssenza.ToUpper.Equals("A") Then

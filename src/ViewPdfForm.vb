@@ -50,7 +50,6 @@ Public Class ViewPdfForm
     Private Sub ViewPdfForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim xmlstream As New StreamXML
-        Dim pdfstream As New StreamPDF
         Dim datefine As Date
         Dim assenzeClass As New AssenzeClass
         Dim listaAssenze As List(Of AssenzaDTO)
@@ -69,15 +68,15 @@ Public Class ViewPdfForm
             End If
 
             If m_action.Equals("DIPENDENTI") Then
-                stream = pdfstream.XMLtoPDF(xmlstream.CreaXml(m_action, QueryDipendentiTableAdapter.GetData), Application.StartupPath & "\PrintTemplate.xslt")
+                stream = StreamPDF.XMLtoPDF(xmlstream.CreaXml(m_action, QueryDipendentiTableAdapter.GetData), Application.StartupPath & "\PrintTemplate.xslt")
             End If
 
             If m_action.Equals("MALATTIE_PERIODO") Then
-                stream = pdfstream.XMLtoPDF(xmlstream.CreaXml(m_action, QueryDipendentiTableAdapter.GetData, m_data_inizio, m_data_fine), Application.StartupPath & "\PrintTemplate.xslt")
+                stream = StreamPDF.XMLtoPDF(xmlstream.CreaXml(m_action, QueryDipendentiTableAdapter.GetData, m_data_inizio, m_data_fine), Application.StartupPath & "\PrintTemplate.xslt")
             End If
 
             If m_action.Equals("RIEPILOGO") Then
-                stream = pdfstream.XMLtoPDF(xmlstream.CreaXml(m_action, QueryDipendentiTableAdapter.GetDataBy(m_id_dipendente), m_id_dipendente, datefine), Application.StartupPath & "\PrintTemplate.xslt")
+                stream = StreamPDF.XMLtoPDF(xmlstream.CreaXml(m_action, QueryDipendentiTableAdapter.GetDataBy(m_id_dipendente), m_id_dipendente, datefine), Application.StartupPath & "\PrintTemplate.xslt")
             End If
 
             ' Both of these need listaAssenze from the block above.
@@ -94,7 +93,7 @@ Public Class ViewPdfForm
                 dataInizioStimata = CDate(QueryDipendentiTableAdapter.GetDataBy(m_id_dipendente).Rows(0).Item(5))
                 dataInizioStimata = dataInizioStimata.AddDays(sum)
                 comportoClass = GestioneMalattieForm.CalcoloDelComporto(dataInizioStimata, listaAssenze)
-                stream = pdfstream.XMLtoPDF(xmlstream.CreaXml(m_action, QueryDipendentiTableAdapter.GetDataBy(m_id_dipendente), listaAssenze, comportoClass), Application.StartupPath & "\PrintTemplate.xslt")
+                stream = StreamPDF.XMLtoPDF(xmlstream.CreaXml(m_action, QueryDipendentiTableAdapter.GetDataBy(m_id_dipendente), listaAssenze, comportoClass), Application.StartupPath & "\PrintTemplate.xslt")
             End If
 
             ' Create overwrites the single stampa.pdf kept per user, so each report replaces the
