@@ -7,7 +7,7 @@ Public Class ComboListClass
     Public Sub New()
         Name = ""
         ' The default identifier is "0".
-        ItemData = CStr(0)
+        ItemData = "0"
     End Sub
     Public Sub New(ByVal Name As String, ByVal ID As String)
         Me.Name = Name

@@ -36,8 +36,6 @@ Public Class ComportoClass
     ''' assegni in giorni e in date e fasce
     ''' </summary>
     Public Function CalcolaComporto(ByVal data_assunzione As Date, ByRef elencoAssenze As List(Of AssenzaDTO), ByVal dataFine As Date, Optional comporto_pre_impostato As Boolean = False) As String
-        Dim bonus_semestri As Integer = 0
-        Dim assegni_InGiorni As Integer = 0
         Dim assenze_filtrate As New List(Of AssenzaDTO)
         m_durata_totale = 0
         ' Only absences marked IsAssenzaUnica and not flagged "D" take part in the totals and
@@ -78,7 +76,6 @@ Public Class ComportoClass
             m_PeriodoMassimoBonusOspedale = 61
             m_Fascia = 1
         Else
-            DiffDate = dataFine.Subtract(data_assunzione)
             If DiffDate.Days / 30.4375 > 72 Then 'fascia 3
                 If Not comporto_pre_impostato Then
                     m_GiorniComporto = 365

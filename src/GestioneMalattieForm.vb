@@ -98,7 +98,7 @@ Public Class GestioneMalattieForm
     'carica l'intero datatable in griglia
     Private Sub GestioneMalattieForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim objrow1, objrow2 As DataRow
-        Dim m_find_ultimo_evento As Boolean
+        Dim trovata_assenza_divisa As Boolean
         Dim m_giorni_cumulati As Integer = 0
         Dim m_giorni_aspettativa As Integer = 0
         Dim m_data_fine_ultimo_evento_non_assenza As Date
@@ -136,7 +136,6 @@ Public Class GestioneMalattieForm
         'selezione dell'ultimo evento dipendente
 
         assenzeBll = New AssenzeClass()
-        ultimaAssenza = New AssenzaDTO()
 
         ultimaAssenza = assenzeBll.GetUltimaAssenza(m_id_dipendente)
 
@@ -180,8 +179,6 @@ Public Class GestioneMalattieForm
         Dim query_table As DataTable
 
 
-        query_table = New DataTable()
-
         query_table = QueryMalattieTableAdapter.GetData(m_id_dipendente)
 
         For Each objrow2 In query_table.Rows
@@ -208,7 +205,7 @@ Public Class GestioneMalattieForm
 
             Dim data_ultimo_evento_non_assenza As Date
 
-            m_find_ultimo_evento = False
+            trovata_assenza_divisa = False
             m_giorni_cumulati = 0
 
             data_ultimo_evento_non_assenza = assenzeBll1.CalcolaDataFineUltimaAssenza(m_id_dipendente)
@@ -256,7 +253,7 @@ Public Class GestioneMalattieForm
             For Each assenza As AssenzaDTO In assenzeList
                 'durante le iterazooni della lista verifica presenza assenze divise 
                 If assenza.IsAssenzaDivisa Then
-                    m_find_ultimo_evento = True
+                    trovata_assenza_divisa = True
                     ' The shown length counts both ends, e.g. 10/01 to 19/01 is 10 days.
                     Label30.Text = "Durata effettiva della prima assenza: " & "dal " & Format(assenza.DataInizioEffettiva, "dd/MM/yyyy") & " al " & Format(assenza.DataFine, "") & " (" & (assenza.DataFine.Subtract(assenza.DataInizioEffettiva).Days + 1) & " giorni)"
                 End If
@@ -443,7 +440,7 @@ Public Class GestioneMalattieForm
             TableLayoutPanel1.Dock = DockStyle.Fill
             ' Row 1 holds Label30, row 3 the red legend and row 4 the yellow note. Each is
             ' collapsed to 0 when it has nothing to show.
-            If m_find_ultimo_evento Then
+            If trovata_assenza_divisa Then
                 TableLayoutPanel1.RowStyles(1).Height = 24
                 Label30.Visible = True
             Else
@@ -909,7 +906,7 @@ Public Class GestioneMalattieForm
 
             If m_proseguimento Then
 
-                Dim lastAssenza As New AssenzaDTO()
+                Dim lastAssenza As AssenzaDTO
                 lastAssenza = assenzeBll.GetUltimaAssenza(m_id_dipendente)
                 lastMessage = lastMessage + vbCrLf + vbCrLf + "L'evento sarà registrato come proseguimento dell'ultima malattia"
 
@@ -1102,7 +1099,7 @@ Public Class GestioneMalattieForm
     End Sub
 
 
-    Private Sub GesioneDb(ByRef elencoAssenze As List(Of AssenzaDTO), ByVal mesi_pagabili_100 As Integer)
+    Private Sub GesioneDb(ByRef elencoAssenze As List(Of AssenzaDTO), ByVal giorni_pagabili_100 As Integer)
 
         Dim objCommand As OleDb.OleDbCommand
 
@@ -1110,7 +1107,6 @@ Public Class GestioneMalattieForm
 
         Dim query_string As String
         Dim parametri As List(Of Object)
-        Dim giorni_pagabili_100 As Integer = mesi_pagabili_100
 
         Try
 

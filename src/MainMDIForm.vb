@@ -310,7 +310,7 @@ Public Class MainMdiForm
 
     Private Sub ModMalattiaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModMalattiaToolStripMenuItem.Click
         Dim malattieObject As New AssenzeClass
-        Dim malattiaDTO As New AssenzaDTO
+        Dim malattiaDTO As AssenzaDTO
         malattiaDTO = malattieObject.GetUltimaAssenza(m_id_dipendente)
         If Year(malattiaDTO.DataInizio) < 2013 And (malattiaDTO.GiorniPagatiBonusMalattia <> 0 Or malattiaDTO.GiorniPagatiBonusOspedale <> 0 _
                               Or malattiaDTO.GiorniPagati_100 <> 0 Or malattiaDTO.GiorniPagati_50 <> 0) Then
